@@ -116,9 +116,35 @@ Partial Public Class baking6DataSet
     End Sub
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+    Friend Overloads Sub InitVars(ByVal initTable As Boolean)
+        Me.tableT_SYS_MENU = CType(MyBase.Tables("T_SYS_MENU"),T_SYS_MENUDataTable)
+        If (initTable = true) Then
+            If (Not (Me.tableT_SYS_MENU) Is Nothing) Then
+                Me.tableT_SYS_MENU.InitVars
+            End If
+        End If
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+    Private Sub InitClass()
+        Me.DataSetName = "baking6DataSet"
+        Me.tableT_SYS_MENU = New T_SYS_MENUDataTable
+        MyBase.Tables.Add(Me.tableT_SYS_MENU)
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
     Private Function ShouldSerializeT_SYS_MENU() As Boolean
         Return false
     End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+    Private Sub SchemaChanged(ByVal sender As Object, ByVal e As Global.System.ComponentModel.CollectionChangeEventArgs)
+        If (e.Action = Global.System.ComponentModel.CollectionChangeAction.Remove) Then
+            Me.InitVars
+        End If
+    End Sub
+    
+    Public Delegate Sub T_SYS_MENURowChangeEventHandler(ByVal sender As Object, ByVal e As T_SYS_MENURowChangeEvent)
     
     '''<summary>
     '''Row event argument class
@@ -221,6 +247,54 @@ Partial Public Class baking6DataSet
             End If
             Me.Prefix = table.Prefix
             Me.MinimumCapacity = table.MinimumCapacity
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Overridable Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Friend Sub InitVars()
+            Me.columnMENUID = MyBase.Columns("MENUID")
+            Me.columnOrderNumber = MyBase.Columns("OrderNumber")
+            Me.columnMENUNAME = MyBase.Columns("MENUNAME")
+            Me.columnMenuPara = MyBase.Columns("MenuPara")
+            Me.columnPARENTID = MyBase.Columns("PARENTID")
+            Me.columnMenu_ClassName = MyBase.Columns("Menu_ClassName")
+            Me.columnToolTipText = MyBase.Columns("ToolTipText")
+            Me.columnImage_Name = MyBase.Columns("Image_Name")
+            Me.columnShortcutKeys = MyBase.Columns("ShortcutKeys")
+            Me.columnMenu_WindowsState = MyBase.Columns("Menu_WindowsState")
+            Me.columnStart_Mode = MyBase.Columns("Start_Mode")
+            Me.columnMEMO = MyBase.Columns("MEMO")
+            Me.columnSys_Flag = MyBase.Columns("Sys_Flag")
+            Me.columnOPERATOR = MyBase.Columns("OPERATOR")
+            Me.columnIsSeparator = MyBase.Columns("IsSeparator")
+            Me.columnUsed_Flag = MyBase.Columns("Used_Flag")
+            Me.columnUpdate_Date = MyBase.Columns("Update_Date")
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Private Sub InitClass()
+            Me.columnMENUID = MyBase.Columns.Add("MENUID", GetType(String))
+            Me.columnOrderNumber = MyBase.Columns.Add("OrderNumber", GetType(Integer))
+            Me.columnMENUNAME = MyBase.Columns.Add("MENUNAME", GetType(String))
+            Me.columnMenuPara = MyBase.Columns.Add("MenuPara", GetType(String))
+            Me.columnPARENTID = MyBase.Columns.Add("PARENTID", GetType(String))
+            Me.columnMenu_ClassName = MyBase.Columns.Add("Menu_ClassName", GetType(String))
+            Me.columnToolTipText = MyBase.Columns.Add("ToolTipText", GetType(String))
+            Me.columnImage_Name = MyBase.Columns.Add("Image_Name", GetType(String))
+            Me.columnShortcutKeys = MyBase.Columns.Add("ShortcutKeys", GetType(String))
+            Me.columnMenu_WindowsState = MyBase.Columns.Add("Menu_WindowsState", GetType(String))
+            Me.columnStart_Mode = MyBase.Columns.Add("Start_Mode", GetType(String))
+            Me.columnMEMO = MyBase.Columns.Add("MEMO", GetType(String))
+            Me.columnSys_Flag = MyBase.Columns.Add("Sys_Flag", GetType(String))
+            Me.columnOPERATOR = MyBase.Columns.Add("OPERATOR", GetType(String))
+            Me.columnIsSeparator = MyBase.Columns.Add("IsSeparator", GetType(String))
+            Me.columnUsed_Flag = MyBase.Columns.Add("Used_Flag", GetType(String))
+            Me.columnUpdate_Date = MyBase.Columns.Add("Update_Date", GetType(Date))
+            Me.PrimaryKey = New Global.System.Data.DataColumn() {Me.columnMENUID}
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
@@ -660,6 +734,46 @@ Namespace baking6DataSetTableAdapters
                 Me._clearBeforeFill = value
             End Set
         End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Private Sub InitAdapter()
+            Me._adapter = New Global.System.Data.SqlClient.SqlDataAdapter
+            Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand("DELETE FROM [T_SYS_MENU] WHERE ([MENUID] = @Original_MENUID)", Me.Connection)
+            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand("INSERT INTO [T_SYS_MENU] ([MENUID], [OrderNumber], [MENUNAME], [MenuPara], [PARENTID], [Menu_ClassName], [ToolTipText], [Image_Name], [ShortcutKeys], [Menu_WindowsState], [Start_Mode], [MEMO], [Sys_Flag], [OPERATOR], [IsSeparator], [Used_Flag], [Update_Date]) VALUES (@MENUID, @OrderNumber, @MENUNAME, @MenuPara, @PARENTID, @Menu_ClassName, @ToolTipText, @Image_Name, @ShortcutKeys, @Menu_WindowsState, @Start_Mode, @MEMO, @Sys_Flag, @OPERATOR, @IsSeparator, @Used_Flag, @Update_Date)", Me.Connection)
+            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand("UPDATE [T_SYS_MENU] SET [MENUID] = @MENUID, [OrderNumber] = @OrderNumber, [MENUNAME] = @MENUNAME, [MenuPara] = @MenuPara, [PARENTID] = @PARENTID, [Menu_ClassName] = @Menu_ClassName, [ToolTipText] = @ToolTipText, [Image_Name] = @Image_Name, [ShortcutKeys] = @ShortcutKeys, [Menu_WindowsState] = @Menu_WindowsState, [Start_Mode] = @Start_Mode, [MEMO] = @MEMO, [Sys_Flag] = @Sys_Flag, [OPERATOR] = @OPERATOR, [IsSeparator] = @IsSeparator, [Used_Flag] = @Used_Flag, [Update_Date] = @Update_Date WHERE ([MENUID] = @Original_MENUID)", Me.Connection)
+            For Each column As Global.System.Data.DataColumn In New Global.XsMenu.baking6DataSet.T_SYS_MENUDataTable().Columns
+                Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter With {.ParameterName = "@" & column.ColumnName, .SourceColumn = column.ColumnName})
+                Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter With {.ParameterName = "@" & column.ColumnName, .SourceColumn = column.ColumnName})
+            Next
+            For Each command As Global.System.Data.SqlClient.SqlCommand In New Global.System.Data.SqlClient.SqlCommand() {Me._adapter.DeleteCommand, Me._adapter.UpdateCommand}
+                command.Parameters.Add("@Original_MENUID", Global.System.Data.SqlDbType.NVarChar, 0, "MENUID").SourceVersion = Global.System.Data.DataRowVersion.Original
+            Next
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Private Sub InitConnection()
+            Me._connection = New Global.System.Data.SqlClient.SqlConnection
+            Me._connection.ConnectionString = Global.XsMenu.My.MySettings.Default.baking6ConnectionString
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Private Sub InitCommandCollection()
+            Me._commandCollection = New Global.System.Data.SqlClient.SqlCommand() {New Global.System.Data.SqlClient.SqlCommand("SELECT MENUID, OrderNumber, MENUNAME, MenuPara, PARENTID, Menu_ClassName, ToolTipText, Image_Name, ShortcutKeys, Menu_WindowsState, Start_Mode, MEMO, Sys_Flag, OPERATOR, IsSeparator, Used_Flag, Update_Date FROM T_SYS_MENU", Me.Connection)}
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Overloads Overridable Function Fill(ByVal dataTable As Global.XsMenu.baking6DataSet.T_SYS_MENUDataTable) As Integer
+            Me.Adapter.SelectCommand = Me.CommandCollection(0)
+            If (Me._clearBeforeFill = true) Then
+                dataTable.Clear
+            End If
+            Return Me.Adapter.Fill(dataTable)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Overloads Overridable Function Update(ByVal dataTable As Global.XsMenu.baking6DataSet.T_SYS_MENUDataTable) As Integer
+            Return Me.Adapter.Update(dataTable)
+        End Function
         
     End Class
     

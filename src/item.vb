@@ -9,4 +9,8 @@ Public Class item
         value = v
         text = t
     End Sub
+
+    Public Overrides Function ToString() As String
+        Return text
+    End Function
 End Class
