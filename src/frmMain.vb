@@ -80,8 +80,8 @@ Public Class frmMain
             SqlDataAdapter1.Update(DataSet1, "T_SYS_MENU")
         Catch ex As Exception
             MsgBox(ex.Message)
-            DataSet1.RejectChanges()
         End Try
+        fun_reload()
         fun_tree()
     End Sub
 
@@ -92,9 +92,13 @@ Public Class frmMain
         Using f As New frmDetail
             If f.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
         End Using
+        fun_reload()
+        If g_bol_menuname_update Or g_bol_parentid_update Then fun_tree()
+    End Sub
+
+    Private Sub fun_reload()
         DataSet1.Clear()
         SqlDataAdapter1.Fill(DataSet1, "T_SYS_MENU")
-        If g_bol_menuname_update Or g_bol_parentid_update Then fun_tree()
     End Sub
 
 End Class

@@ -112,6 +112,17 @@ Public Class Jobs
             Assert.Equal("E|Edit|0|1,F|File|0|2,F1|Open|F|1", Table())
             Assert.Equal("Menus(Edit,File(Open))", Tree(main.TreeView1.Nodes))
             Assert.Equal("Open", Grid(main))
+            ' Another user deleted Open and added Close first: the failure shows, and the tree and grid show the database.
+            Execute("DELETE FROM T_SYS_MENU WHERE MENUID = @p0", "F1")
+            Execute("INSERT INTO T_SYS_MENU (MENUID, MENUNAME, PARENTID) VALUES (@p0, @p1, @p2)", "F3", "Close", "F")
+            Dim message As String = Nothing
+            OnDialog(Of Form)(Sub(box)
+                                  message = MessageText(box)
+                                  box.DialogResult = DialogResult.Yes
+                              End Sub, Sub() Click(main, main.tbDelete))
+            Assert.Contains("DeleteCommand affected 0 of the expected 1 records", message)
+            Assert.Equal("Menus(Edit,File(Close))", Tree(main.TreeView1.Nodes))
+            Assert.Equal("Close", Grid(main))
         End Using
     End Sub
 
@@ -140,7 +151,7 @@ Public Class Jobs
                          ' Another user stores the same MENUID first.
                          Execute("INSERT INTO T_SYS_MENU (MENUID, MENUNAME, PARENTID) VALUES (@p0, @p1, @p2)", "Z", "Theirs", "0")
                          OnDialog(Of Form)(Sub(box)
-                                      message = box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box)
+                                      message = MessageText(box)
                                       box.Close()
                                   End Sub, Sub() detail.btnOk.PerformClick())
                          stillOpen = detail.Visible
@@ -188,21 +199,26 @@ Public Class Jobs
         box.DataBindings(0).WriteValue()
     End Sub
 
-    ' Runs trigger, and handle on the modal form (frmDetail or a message box) that opens meanwhile; tells whether one opened.
+    ' Runs trigger, and handle on each modal form of type T (frmDetail or a message box) that opens meanwhile;
+    ' tells whether one opened.
     Private Shared Function OnDialog(Of T As Form)(ByVal handle As Action(Of T), ByVal trigger As Action) As Boolean
-        Dim opened As Boolean = False
+        Dim handled As New List(Of T)
         Using timer As New Timer With {.Interval = 50}
             AddHandler timer.Tick, Sub()
-                                       Dim dialog As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal)
-                                       If dialog Is Nothing Then Return
-                                       timer.Stop()
-                                       opened = True
+                                       Dim dialog As T = Application.OpenForms.OfType(Of T).LastOrDefault(Function(f) f.Modal)
+                                       If dialog Is Nothing OrElse handled.Contains(dialog) Then Return
+                                       handled.Add(dialog)
                                        handle(dialog)
                                    End Sub
             timer.Start()
             trigger()
         End Using
-        Return opened
+        Return handled.Count > 0
+    End Function
+
+    ' Mono's message box keeps its text in a private field.
+    Private Shared Function MessageText(ByVal box As Form) As String
+        Return box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box)
     End Function
 
     Private Shared Function Tree(ByVal nodes As TreeNodeCollection) As String
