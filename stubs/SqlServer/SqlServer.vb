@@ -89,16 +89,14 @@ Module SqlServer
             Dim count As UShort = r.ReadUInt16()
             Return If(count = &HFFFF, DBNull.Value, Encoding.Unicode.GetString(r.ReadBytes(count)))
         End If
-        r.ReadByte() ' INTN, DATETIMN, BITN: the length in TYPE_INFO, then the value's own
+        r.ReadByte() ' INTN, DATETIMN: the length in TYPE_INFO, then the value's own
         Dim v() As Byte = r.ReadBytes(r.ReadByte())
         If v.Length = 0 Then Return DBNull.Value
         Select Case type
             Case &H26
-                Return If(v.Length = 4, BitConverter.ToInt32(v, 0), BitConverter.ToInt64(v, 0))
+                Return BitConverter.ToInt32(v, 0)
             Case &H6F
                 Return New Date(1900, 1, 1).AddDays(BitConverter.ToInt32(v, 0)).AddTicks(BitConverter.ToUInt32(v, 4) * TimeSpan.TicksPerSecond \ 300)
-            Case &H68
-                Return v(0) <> 0
         End Select
         Throw New NotSupportedException("TDS type " & type)
     End Function
@@ -147,12 +145,10 @@ Module SqlServer
             w.Write(0UI) ' user type
             w.Write(CUShort(1)) ' nullable
             Select Case codes(i)
-                Case TypeCode.Int32, TypeCode.Int64
-                    w.Write(New Byte() {&H26, If(codes(i) = TypeCode.Int32, 4, 8)})
+                Case TypeCode.Int32
+                    w.Write(New Byte() {&H26, 4})
                 Case TypeCode.DateTime
                     w.Write(New Byte() {&H6F, 8})
-                Case TypeCode.Double
-                    w.Write(New Byte() {&H6D, 8})
                 Case Else
                     w.Write(CByte(&HE7))
                     w.Write(CUShort(8000))
@@ -166,7 +162,7 @@ Module SqlServer
             For i As Integer = 0 To r.FieldCount - 1
                 Dim value As Object = r.GetValue(i)
                 If IsDBNull(value) Then
-                    If codes(i) = TypeCode.Int32 OrElse codes(i) = TypeCode.Int64 OrElse codes(i) = TypeCode.DateTime OrElse codes(i) = TypeCode.Double Then
+                    If codes(i) = TypeCode.Int32 OrElse codes(i) = TypeCode.DateTime Then
                         w.Write(CByte(0))
                     Else
                         w.Write(&HFFFFUS)
@@ -177,17 +173,11 @@ Module SqlServer
                     Case TypeCode.Int32
                         w.Write(CByte(4))
                         w.Write(Convert.ToInt32(value))
-                    Case TypeCode.Int64
-                        w.Write(CByte(8))
-                        w.Write(Convert.ToInt64(value))
                     Case TypeCode.DateTime
                         Dim d As Date = value
                         w.Write(CByte(8))
                         w.Write(CInt((d.Date - New Date(1900, 1, 1)).TotalDays))
                         w.Write(CUInt(d.TimeOfDay.Ticks * 300 \ TimeSpan.TicksPerSecond))
-                    Case TypeCode.Double
-                        w.Write(CByte(8))
-                        w.Write(Convert.ToDouble(value))
                     Case Else
                         Dim text As String = Convert.ToString(value, Globalization.CultureInfo.InvariantCulture)
                         w.Write(CUShort(text.Length * 2))
