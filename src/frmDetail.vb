@@ -5,10 +5,10 @@ Public Class frmDetail
     <System.Diagnostics.DebuggerNonUserCode()> _
     Public Sub New()
         InitializeComponent()
-        AddHandler Load, AddressOf Forml_Load
+        AddHandler Load, AddressOf frmDetail_Load
     End Sub
 
-    Private Sub Forml_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmDetail_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         Me.T_SYS_MENUTableAdapter.Fill(Me.Baking6DataSet.T_SYS_MENU)
         PARENTIDComboBox.Items.Add(New item("0", "(top level)"))
         For Each r As baking6DataSet.T_SYS_MENURow In Baking6DataSet.T_SYS_MENU

@@ -6,16 +6,16 @@ Public Class frmMain
 
     Public Sub New()
         InitializeComponent()
-        ' Load is wired here rather than with a Handles clause, so Form2_Load runs on each
+        ' Load is wired here rather than with a Handles clause, so frmMain_Load runs on each
         ' instance after InitializeComponent.
-        AddHandler Load, AddressOf Form2_Load
+        AddHandler Load, AddressOf frmMain_Load
     End Sub
 
     Private Sub DataGridView1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridView1.DoubleClick
         fun_update()
     End Sub
 
-    Private Sub Form2_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         DataSet1 = New DataSet
         SqlDataAdapter1 = New SqlClient.SqlDataAdapter("SELECT * FROM T_SYS_MENU", My.Settings.baking6ConnectionString)
         SqlDataAdapter1.DeleteCommand = New SqlClient.SqlCommand("DELETE FROM T_SYS_MENU WHERE MENUID = @MENUID", SqlDataAdapter1.SelectCommand.Connection)
